@@ -93,14 +93,14 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Telco1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Telco1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Telco1.CheckedChanged
         If Telco1.Checked Then Telc1 = 1 Else Telc1 = 0
         Button2.Enabled = True
     End Sub
 
-    Private Sub Mcol1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Mcol1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Mcol1.SelectedIndexChanged
 
-        Col1 = Mcol1.SelectedIndex
+        Col1 = Mcol1.SelectedItem
         Button2.Enabled = True
     End Sub
 
@@ -387,7 +387,7 @@ Public Class Form1
 
 
     Private Sub MicOpenClr_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MicOpenClr.SelectedIndexChanged
-        Col2 = MicOpenClr.SelectedIndex
+        Col2 = MicOpenClr.SelectedItem
         Button2.Enabled = True
     End Sub
 
@@ -420,6 +420,13 @@ Public Class Form1
         Catch ex As Exception
             MessageBox.Show("Error processing color. Ensure format is R,G,B with values between 0-255.")
         End Try
+    End Sub
+
+    Private Sub ColorPick_Click(sender As Object, e As EventArgs) Handles ColorPick.Click
+        If pickColor.ShowDialog() = DialogResult.OK Then
+            Colorbox.Text = pickColor.Color.R & "," & pickColor.Color.G & "," & pickColor.Color.B
+            Button2.Enabled = True
+        End If
     End Sub
 
     Private Sub PictureBox1_Click(sender As Object, e As EventArgs) Handles PictureBox1.Click
@@ -516,7 +523,7 @@ Public Class Form1
     Private Sub Portlst1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Portlst1.DoubleClick
 
         If SerialPort1.IsOpen = True Then SerialPort1.Close()
-        Cport = Portlst1.SelectedValue
+        Cport = Portlst1.SelectedItem
         Button2.Enabled = False
         SerialPort1.PortName = Cport
         SerialPort1.Open()
