@@ -153,7 +153,7 @@ Public Class Form1
                         ToolStripStatusLabel1.Text = "Error closing port: " & ex.Message
                     End Try
                     Try
-                        ActiveForm.Close()
+                        Me.Close()
                     Catch ex As Exception
                         ToolStripStatusLabel1.Text = "Error closing form: " & ex.Message
                     End Try
@@ -172,7 +172,7 @@ Public Class Form1
                         ToolStripStatusLabel1.Text = "Error closing port: " & ex.Message
                     End Try
                     Try
-                        ActiveForm.Close()
+                        Me.Close()
                     Catch ex As Exception
                         ToolStripStatusLabel1.Text = "Error closing form: " & ex.Message
                     End Try
@@ -564,8 +564,9 @@ Public Class Form1
             Result = MsgBox("(initialize) " & ex.Message, MsgBoxStyle.Critical, "ERROR")
         End Try
 
-        ' Update the status and discard output buffer
+        ' Update the status and discard output buffer once init:1 has had time to leave
         ToolStripStatusLabel1.Text = "OnAir box found at: " & Cport
+        Thread.Sleep(sleepDuration)
         SerialPort1.DiscardOutBuffer()
 
         ' The box's reply is read through BtnRd_Click, which waits two seconds before reading.

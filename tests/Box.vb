@@ -17,6 +17,17 @@ Public Module Box
         form.Dispose()
     End Sub
 
+    ''' <summary>Clicks a button on the tab that holds it, as a user would.</summary>
+    Public Sub Click(form As Form1, tab As TabPage, button As Button)
+        form.TabControl1.SelectedTab = tab
+        button.PerformClick()
+    End Sub
+
+    ''' <summary>Feeds lines to Form1 as if the box had sent them.</summary>
+    Public Sub Parse(form As Form1, ParamArray lines As String())
+        GetType(Form1).GetMethod("ParseSerialData", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {lines.ToList()})
+    End Sub
+
     Public Sub WaitFor(condition As Func(Of Boolean))
         Dim deadline = DateTime.Now.AddSeconds(10)
         While Not condition() AndAlso DateTime.Now < deadline

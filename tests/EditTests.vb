@@ -1,0 +1,103 @@
+Public Class EditTests
+    Private Shared Function SentOnSave(form As Form1) As String()
+        Dim before = Received().Length
+        Click(form, form.TabPage4, form.Button2)
+        Assert.True(form.IsDisposed)
+        Return Received().Skip(before).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub TelcoChangeReachesTheBoxOnSave()
+        Dim form = Start()
+        Try
+            form.Telco1.Checked = Not form.Telco1.Checked
+            Dim expected = "TC:" & If(form.Telco1.Checked, "1", "0")
+            Assert.Contains(expected, SentOnSave(form))
+        Finally
+            Finish(form)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ColourNamesReadFromTheBoxShowAndGoBackOnSave()
+        Dim box = Stored()
+        Dim form = Start()
+        Try
+            Assert.Equal(box("MC"), form.Mcol1.Text)
+            Assert.Equal(box("OC"), form.MicOpenClr.Text)
+            form.Button2.Enabled = True
+            Dim sent = SentOnSave(form)
+            Assert.Contains("MC:" & box("MC"), sent)
+            Assert.Contains("OC:" & box("OC"), sent)
+        Finally
+            Finish(form)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PickSendsTheChosenColourOnSave()
+        Dim form = Start()
+        Try
+            Dim dialog As New DialogAnswer("OK", Sub() form.pickColor.Color = Color.FromArgb(30, 50, 40))
+            Click(form, form.TabPage6, form.ColorPick)
+            Assert.Equal(Color.FromArgb(30, 50, 40), form.uColor.BackColor)
+            Assert.Contains("UCOL:30,50,40", SentOnSave(form))
+        Finally
+            Finish(form)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub NetworkRolesEnableTheirFieldsAndMarkUnsaved()
+        Dim form = Start()
+        Try
+            Dim alone As RadioButton = form.Controls.Find("Alone1", True)(0)
+            Dim fields As Control() = {form.BoxNR, form.SSID1, form.PASS1, form.Hide1, form.ServerIP}
+            form.Button2.Enabled = False
+            alone.Checked = True
+            Assert.True(form.Button2.Enabled)
+            Assert.Equal({False, False, False, False, False}, fields.Select(Function(c) c.Enabled))
+            form.Master1.Checked = True
+            Assert.Equal({False, True, True, True, False}, fields.Select(Function(c) c.Enabled))
+            form.Slave1.Checked = True
+            Assert.Equal({True, True, True, True, True}, fields.Select(Function(c) c.Enabled))
+        Finally
+            Finish(form)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ShowAndHideThePassword()
+        Dim form = Start()
+        Try
+            Click(form, form.TabPage5, form.Hide1)
+            Assert.False(form.PASS1.UseSystemPasswordChar)
+            Assert.Equal("Hide", form.Hide1.Text)
+            form.Hide1.PerformClick()
+            Assert.True(form.PASS1.UseSystemPasswordChar)
+            Assert.Equal("Show", form.Hide1.Text)
+        Finally
+            Finish(form)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SaveSendsSettingsOfEveryTabAndTheBoxKeepsThem()
+        Dim form = Start()
+        Try
+            form.NO2.Checked = Not form.NO2.Checked
+            form.Brt1.SelectedIndex = (form.Brt1.SelectedIndex + 1) Mod 10
+            form.SSID1.Text &= "x"
+            Dim pl2 = form.NO2.Checked, brightness = form.Brt1.SelectedIndex, ssid = form.SSID1.Text
+            Dim sent = SentOnSave(form)
+            Assert.Equal("STORE:1", sent(sent.Length - 2))
+            Assert.Contains("BR:" & brightness, sent)
+            form = Start()
+            Assert.Equal(pl2, form.NO2.Checked)
+            Assert.Equal(brightness, form.Brt1.SelectedIndex)
+            Assert.Equal(ssid, form.SSID1.Text)
+        Finally
+            Finish(form)
+        End Try
+    End Sub
+End Class
