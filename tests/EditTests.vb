@@ -19,15 +19,18 @@ Public Class EditTests
     End Sub
 
     <Fact>
-    Public Sub ColourNamesReadFromTheBoxShowAndGoBackOnSave()
+    Public Sub ColourNamesReadFromTheBoxShowAndAChosenOneMarksUnsavedAndGoesToTheBox()
         Dim box = Stored()
         Dim form = Start()
         Try
-            Assert.Equal(box("MC"), form.Mcol1.Text)
-            Assert.Equal(box("OC"), form.MicOpenClr.Text)
-            form.Button2.Enabled = True
+            Assert.Equal(box("MC"), form.Mcol1.SelectedItem)
+            Assert.Equal(box("OC"), form.MicOpenClr.SelectedItem)
+            form.Button2.Enabled = False
+            form.Mcol1.SelectedIndex = (form.Mcol1.SelectedIndex + 1) Mod form.Mcol1.Items.Count
+            Assert.True(form.Button2.Enabled)
+            Dim closed = form.Mcol1.Text
             Dim sent = SentOnSave(form)
-            Assert.Contains("MC:" & box("MC"), sent)
+            Assert.Contains("MC:" & closed, sent)
             Assert.Contains("OC:" & box("OC"), sent)
         Finally
             Finish(form)
