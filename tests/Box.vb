@@ -11,6 +11,16 @@ Public Module Box
         Return started
     End Function
 
+    ''' <summary>Runs a test on a started Form1, then closes its port and window.</summary>
+    Public Sub WithForm(test As Action(Of Form1))
+        Dim form = Start()
+        Try
+            test(form)
+        Finally
+            Finish(form)
+        End Try
+    End Sub
+
     ''' <summary>Closes the port and the window that a test left open.</summary>
     Public Sub Finish(form As Form1)
         If form.SerialPort1.IsOpen Then form.SerialPort1.Close()

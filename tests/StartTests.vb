@@ -25,54 +25,48 @@ Public Class StartTests
     <Fact>
     Public Sub ChoosingThePortShowsTheBoxSettingsOnTheTabs()
         Dim box = Stored()
-        Dim form = Start()
-        Try
-            Assert.Equal(box("MM") = "1", form.Mid1.Checked)
-            Assert.Equal(box("IM") = "1", form.Mm1.Checked)
-            Assert.Equal(box("PL1") = "1", form.NO1.Checked)
-            Assert.Equal(box("PL2") = "1", form.NO2.Checked)
-            Assert.Equal(box("TC") = "1", form.Telco1.Checked)
-            Assert.Equal(CInt(box("BR")), form.Brt1.SelectedIndex)
-            Assert.Equal(box("MS") = "1", form.Slave1.Checked)
-            Assert.Equal(box("IP"), form.BoxNR.Text)
-            Assert.Equal(box("SSID"), form.SSID1.Text)
-            Assert.Equal(box("PASS"), form.PASS1.Text)
-            Assert.Equal(box("SADDR"), form.ServerIP.Text)
-            Assert.Equal(box("ADDR"), form.ADDR1.Text)
-        Finally
-            Finish(form)
-        End Try
+        WithForm(
+            Sub(form)
+                Assert.Equal(box("MM") = "1", form.Mid1.Checked)
+                Assert.Equal(box("IM") = "1", form.Mm1.Checked)
+                Assert.Equal(box("PL1") = "1", form.NO1.Checked)
+                Assert.Equal(box("PL2") = "1", form.NO2.Checked)
+                Assert.Equal(box("TC") = "1", form.Telco1.Checked)
+                Assert.Equal(CInt(box("BR")), form.Brt1.SelectedIndex)
+                Assert.Equal(box("MS") = "1", form.Slave1.Checked)
+                Assert.Equal(box("IP"), form.BoxNR.Text)
+                Assert.Equal(box("SSID"), form.SSID1.Text)
+                Assert.Equal(box("PASS"), form.PASS1.Text)
+                Assert.Equal(box("SADDR"), form.ServerIP.Text)
+                Assert.Equal(box("ADDR"), form.ADDR1.Text)
+            End Sub)
     End Sub
 
     <Fact>
     Public Sub DoubleClickOnThePortListConnectsAgain()
-        Dim form = Start()
-        Try
-            form.SSID1.Text = ""
-            Dim inits = Received().Count(Function(l) l = "init:1")
-            GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form.Portlst1, {EventArgs.Empty})
-            Assert.True(form.SerialPort1.IsOpen)
-            Assert.Equal(inits + 1, Received().Count(Function(l) l = "init:1"))
-            Assert.Equal(Stored()("SSID"), form.SSID1.Text)
-        Finally
-            Finish(form)
-        End Try
+        WithForm(
+            Sub(form)
+                form.SSID1.Text = ""
+                Dim inits = Received().Count(Function(l) l = "init:1")
+                GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form.Portlst1, {EventArgs.Empty})
+                Assert.True(form.SerialPort1.IsOpen)
+                Assert.Equal(inits + 1, Received().Count(Function(l) l = "init:1"))
+                Assert.Equal(Stored()("SSID"), form.SSID1.Text)
+            End Sub)
     End Sub
 
     <Fact>
     Public Sub ConnectReadsTheLinesWaitingOnThePort()
-        Dim form = Start()
-        Try
-            form.SSID1.Text = ""
-            form.ADDR1.Text = ""
-            form.SerialPort1.WriteLine("init:1")
-            ' Connecting disabled the button; it reads whatever waits on the open port.
-            form.BtnRd.Enabled = True
-            Click(form, form.TabPage4, form.BtnRd)
-            Assert.Equal(Stored()("SSID"), form.SSID1.Text)
-            Assert.Equal(Stored()("ADDR"), form.ADDR1.Text)
-        Finally
-            Finish(form)
-        End Try
+        WithForm(
+            Sub(form)
+                form.SSID1.Text = ""
+                form.ADDR1.Text = ""
+                form.SerialPort1.WriteLine("init:1")
+                ' Connecting disabled the button; it reads whatever waits on the open port.
+                form.BtnRd.Enabled = True
+                Click(form, form.TabPage4, form.BtnRd)
+                Assert.Equal(Stored()("SSID"), form.SSID1.Text)
+                Assert.Equal(Stored()("ADDR"), form.ADDR1.Text)
+            End Sub)
     End Sub
 End Class
