@@ -39,6 +39,8 @@ Public Class StartTests
                 Assert.Equal(box("PASS"), form.PASS1.Text)
                 Assert.Equal(box("SADDR"), form.ServerIP.Text)
                 Assert.Equal(box("ADDR"), form.ADDR1.Text)
+                Dim preview = form.uColor.BackColor
+                Assert.Equal(box("UCOL"), preview.R & "," & preview.G & "," & preview.B)
             End Sub)
     End Sub
 
