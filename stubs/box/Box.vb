@@ -6,10 +6,11 @@ Module Box
     Function Main(args As String()) As Integer
         Dim settingsFile = args(1)
         Dim settings As New Dictionary(Of String, String)
-        For Each line In File.ReadAllLines(settingsFile)
-            Dim colon = line.IndexOf(":"c)
-            If colon > 0 Then settings(line.Substring(0, colon)) = line.Substring(colon + 1)
-        Next
+        Dim take = Sub(line As String)
+                       Dim colon = line.IndexOf(":"c)
+                       If colon > 0 Then settings(line.Substring(0, colon)) = line.Substring(colon + 1)
+                   End Sub
+        Array.ForEach(File.ReadAllLines(settingsFile), take)
 
         Using port As New FileStream(args(0), FileMode.Open, FileAccess.ReadWrite),
               reader As New StreamReader(port), writer As New StreamWriter(port)
@@ -19,7 +20,6 @@ Module Box
                 If line Is Nothing Then Return 0
                 line = line.TrimEnd(ControlChars.Cr)
                 File.AppendAllText(args(2), line & vbLf)
-                Dim colon = line.IndexOf(":"c)
                 If line = "init:1" Then
                     For Each setting In settings
                         writer.WriteLine(setting.Key & ":" & setting.Value)
@@ -29,8 +29,8 @@ Module Box
                     File.WriteAllLines(settingsFile, settings.Select(Function(s) s.Key & ":" & s.Value))
                 ElseIf line = "FWUPD:1" Then
                     Console.WriteLine("Box: in update mode")
-                ElseIf colon > 0 Then
-                    settings(line.Substring(0, colon)) = line.Substring(colon + 1)
+                Else
+                    take(line)
                 End If
             Loop
         End Using
