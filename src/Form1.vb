@@ -23,10 +23,11 @@ Public Class Form1
     Public Col1 As String
     Public Col2 As String
     Public Bright1 As String
-    Public Pol1 As String
-    Public Pol2 As String
-    Public Pol3 As String
-    Public Pol4 As String
+    ' The N/C boxes start unticked, so the PL values start as "0" until the box sends its own.
+    Public Pol1 As String = "0"
+    Public Pol2 As String = "0"
+    Public Pol3 As String = "0"
+    Public Pol4 As String = "0"
     Public SerMod As Boolean
     Public SerMul As Boolean
     Public SerTel As Boolean
@@ -43,10 +44,11 @@ Public Class Form1
         Dim Writesleep As New TimeSpan(0, 0, 2)
         ' This string feeds only the Write1 log and Sermess. The box receives the separate
         ' WriteLine calls below, one KEY:value line each.
-        message = "MM:" & Mode1 & "\nIM:" & Multi1 & "\nBR:" & Bright1 & "\nMC:" & Telc1 & "\nTC:" & Telc1 & "\nPL1:" & _
-        Pol1 & "\nPL2:" & Pol2 & "\nPL3:" & Pol3 & "\nPL4:" & Pol4 & "\nOC:" & Col2 & "\nMS:" & Mast1 & "\nIP:" & BoxIP & "\n"
-        If SerialPort1.IsOpen = False Then SerialPort1.Open()
+        message = "MM:" & Mode1 & vbNewLine & "IM:" & Multi1 & vbNewLine & "BR:" & Bright1 & vbNewLine & "MC:" & Col1 & vbNewLine & _
+        "TC:" & Telc1 & vbNewLine & "PL1:" & Pol1 & vbNewLine & "PL2:" & Pol2 & vbNewLine & "PL3:" & Pol3 & vbNewLine & _
+        "PL4:" & Pol4 & vbNewLine & "OC:" & Col2 & vbNewLine & "MS:" & Mast1 & vbNewLine & "IP:" & BoxIP & vbNewLine
         Try
+            If SerialPort1.IsOpen = False Then SerialPort1.Open()
             Sermess = message
             ' A write blocked longer than 5000 ms throws, which the Catch below reports.
             SerialPort1.WriteTimeout = 5000
@@ -78,13 +80,15 @@ Public Class Form1
             Sermess = ("Error: Serial Port read timed out.")
             Result = MsgBox("No available comport found Button2_Click" & ex.Message, MsgBoxStyle.Critical, "ERROR")
             SerialPort1.Close()
+            ' The settings were not written: they stay unsaved and the form stays open.
+            Exit Sub
         End Try
 
         Write1.Text = Write1.Text & vbNewLine & message
         ' Disabling the save button marks the settings as saved for Button1_Click.
         Button2.Enabled = False
         ' The two-second pause lets queued bytes leave before DiscardOutBuffer drops anything
-        ' still pending. It runs even after a write failure.
+        ' still pending.
         Thread.Sleep(Writesleep)
         SerialPort1.DiscardOutBuffer()
         ToolStripStatusLabel1.Text = ("Writing finished!")
@@ -138,8 +142,8 @@ Public Class Form1
                 If Result = MsgBoxResult.Yes Then
                     ' Yes: save via Button2_Click
                     Try
-                        ' Button2_Click closes the port and the form itself, so this branch needs
-                        ' no close of its own.
+                        ' Button2_Click closes the port and the form itself once the settings are
+                        ' written, so this branch needs no close of its own.
                         Button2_Click(Button2, Nothing)
                     Catch ex As Exception
                         ToolStripStatusLabel1.Text = "Error saving settings: " & ex.Message
@@ -204,11 +208,11 @@ Public Class Form1
         ' At least two bytes must be waiting. Otherwise nothing is parsed and the fields below are
         ' applied with whatever values they already hold.
         If SerialPort1.BytesToRead > 1 Then
+            ' Read all available lines into a list
+            Dim lines As New List(Of String)
             Try
                 SerialPort1.ReadTimeout = 5000
                 ToolStripStatusLabel1.Text = ("Reading from box!")
-                ' Read all available lines into a list
-                Dim lines As New List(Of String)
                 ' This drains only what has already arrived. A trailing partial line with no
                 ' newline blocks ReadLine for up to ReadTimeout, and the timeout is caught below.
                 While SerialPort1.BytesToRead > 0
@@ -219,7 +223,8 @@ Public Class Form1
             Catch ex As Exception
                 Result = MsgBox("No available comport found (Btnrd_Click)" & ex.Message, MsgBoxStyle.Critical, "ERROR")
                 SerialPort1.Close()
-
+                ' The lines read before the failure are still applied.
+                ParseSerialData(lines)
             End Try
         End If
         ' Mast1 codes: "0" is Server, "1" is Client, "2" is Stand Alone. Setting Checked here
@@ -275,8 +280,9 @@ Public Class Form1
             Telco1.Checked = True
         End If
 
-        ' Leftover input is dropped so the next read starts on a fresh reply.
-        SerialPort1.DiscardInBuffer()
+        ' Leftover input is dropped so the next read starts on a fresh reply; a failed read has
+        ' closed the port already.
+        If SerialPort1.IsOpen Then SerialPort1.DiscardInBuffer()
 
     End Sub
 
@@ -290,11 +296,11 @@ Public Class Form1
 
         ' Unlike BtnRd_Click, this reads once a single byte is waiting.
         If SerialPort1.BytesToRead > 0 Then
+            ' Read all available lines into a list
+            Dim lines As New List(Of String)
             Try
                 SerialPort1.ReadTimeout = 5000
                 ToolStripStatusLabel1.Text = ("Reading from box!")
-                ' Read all available lines into a list
-                Dim lines As New List(Of String)
                 While SerialPort1.BytesToRead > 0
                     lines.Add(SerialPort1.ReadLine())
                 End While
@@ -303,7 +309,7 @@ Public Class Form1
             Catch ex As Exception
                 Result = MsgBox("No available comport found (Btnrd_Click)" & ex.Message, MsgBoxStyle.Critical, "ERROR")
                 SerialPort1.Close()
-
+                ParseSerialData(lines)
             End Try
 
         End If
@@ -436,10 +442,11 @@ Public Class Form1
     Private Sub btnUpdate_Click(sender As Object, e As EventArgs) Handles btnUpdate.Click
 
         Dim updateSleep As New TimeSpan(0, 0, 2)
-        message = "MM:" & Mode1 & "\nIM:" & Multi1 & "\nBR:" & Bright1 & "\nMC:" & Telc1 & "\nTC:" & Telc1 & "\nPL1:" & _
-        Pol1 & "\nPL2:" & Pol2 & "\nPL3:" & Pol3 & "\nPL4:" & Pol4 & "\nOC:" & Col2 & "\nMS:" & Mast1 & "\nIP:" & BoxIP & "\n"
-        If SerialPort1.IsOpen = False Then SerialPort1.Open()
+        message = "MM:" & Mode1 & vbNewLine & "IM:" & Multi1 & vbNewLine & "BR:" & Bright1 & vbNewLine & "MC:" & Col1 & vbNewLine & _
+        "TC:" & Telc1 & vbNewLine & "PL1:" & Pol1 & vbNewLine & "PL2:" & Pol2 & vbNewLine & "PL3:" & Pol3 & vbNewLine & _
+        "PL4:" & Pol4 & vbNewLine & "OC:" & Col2 & vbNewLine & "MS:" & Mast1 & vbNewLine & "IP:" & BoxIP & vbNewLine
         Try
+            If SerialPort1.IsOpen = False Then SerialPort1.Open()
             Sermess = message
             SerialPort1.WriteTimeout = 5000
 
@@ -453,6 +460,8 @@ Public Class Form1
             Sermess = ("Error: Serial Port read timed out.")
             Result = MsgBox("No available comport found Button2_Click" & ex.Message, MsgBoxStyle.Critical, "ERROR")
             SerialPort1.Close()
+            ' The box is not in update mode, so the form stays open.
+            Exit Sub
         End Try
 
 
@@ -562,6 +571,8 @@ Public Class Form1
             ToolStripStatusLabel1.Text = "OnAir box found at: " & Cport
         Catch ex As Exception
             Result = MsgBox("(initialize) " & ex.Message, MsgBoxStyle.Critical, "ERROR")
+            ' No box was reached on this port, so there is nothing to read.
+            Exit Sub
         End Try
 
         ' Update the status and discard output buffer once init:1 has had time to leave
@@ -612,10 +623,10 @@ Public Class Form1
     ' Parse the serial data and assign values to variables
     Private Sub ParseSerialData(lines As List(Of String))
         For Each line As String In lines
-            ' Splitting on every colon keeps only the text between the first and second colon, so
-            ' "PASS:ab:cd" yields "ab". Lines without a colon are skipped. If the box ends lines
+            ' Splitting at the first colon only keeps the rest of the line as the value, so
+            ' "PASS:ab:cd" yields "ab:cd". Lines without a colon are skipped. If the box ends lines
             ' with CR LF, the CR stays on the value because ReadLine stops only at the newline.
-            Dim parts As String() = line.Split(":"c)
+            Dim parts As String() = line.Split({":"c}, 2)
             If parts.Length > 1 Then
                 ' Option Compare Text makes these key matches case-insensitive, so "mm:1" is
                 ' handled like "MM:1".

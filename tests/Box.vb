@@ -47,6 +47,11 @@ Public Module Box
         Assert.True(condition())
     End Sub
 
+    ''' <summary>Pauses the box's line (STOP): nothing reaches the box or comes back. CONT resumes it.</summary>
+    Public Sub Signal(name As String)
+        Process.Start("kill", "-" & name & " " & Environment.GetEnvironmentVariable("BOX_LINE_PID")).WaitForExit()
+    End Sub
+
     ''' <summary>The lines that the box received since the run began.</summary>
     Public Function Received() As String()
         Return File.ReadAllLines(Environment.GetEnvironmentVariable("BOX_LOG"))

@@ -28,4 +28,40 @@ Public Class CloseTests
                 Assert.True(form.IsDisposed)
             End Sub)
     End Sub
+
+    <Theory>
+    <InlineData(False, False)>
+    <InlineData(True, False)>
+    <InlineData(False, True)>
+    <InlineData(True, True)>
+    Public Sub AFailedWriteShowsTheErrorAndKeepsTheFormOpenAndUnsaved(update As Boolean, portGone As Boolean)
+        WithForm(
+            Sub(form)
+                form.Button2.Enabled = True
+                If portGone Then
+                    Dim chosen As New DialogAnswer("OK")
+                    form.Portlst1.SelectedIndex = form.Portlst1.Items.Add("/dev/ttyUSB1")
+                End If
+                Signal("STOP")
+                Try
+                    ' Nothing is carried to the box now, so the line fills up and the next write fails.
+                    form.SerialPort1.WriteTimeout = 1
+                    For Each fill In If(portGone, New String() {}, {New String("x"c, 1023), ""})
+                        Assert.ThrowsAny(Of Exception)(
+                            Sub()
+                                Do
+                                    form.SerialPort1.WriteLine(fill)
+                                Loop
+                            End Sub)
+                    Next
+                    Dim dialog As New DialogAnswer("OK")
+                    Click(form, If(update, form.TabPage2, form.TabPage4), If(update, form.btnUpdate, form.Button2))
+                    Assert.StartsWith("No available comport found Button2_Click", dialog.Message)
+                    Assert.False(form.IsDisposed)
+                    Assert.True(form.Button2.Enabled)
+                Finally
+                    Signal("CONT")
+                End Try
+            End Sub)
+    End Sub
 End Class

@@ -1,10 +1,10 @@
 Public Class RuleTests
     <Fact>
-    Public Sub KeysMatchInAnyCaseValuesEndAtTheSecondColonAndLinesWithoutOneAreSkipped()
+    Public Sub KeysMatchInAnyCaseValuesRunToTheLineEndAndLinesWithoutAColonAreSkipped()
         Dim form As New Form1()
         Parse(form, "mm:1", "Pass:ab:cd", "ssid:net", "SSID")
         Assert.Equal("1", form.Mode1)
-        Assert.Equal("ab", form.PASS1.Text)
+        Assert.Equal("ab:cd", form.PASS1.Text)
         Assert.Equal("net", form.SSID1.Text)
         form.Dispose()
     End Sub

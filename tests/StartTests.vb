@@ -71,4 +71,46 @@ Public Class StartTests
                 Assert.Equal(Stored()("ADDR"), form.ADDR1.Text)
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ConnectKeepsTheLinesReadBeforeALineThatIsCutOff()
+        WithForm(
+            Sub(form)
+                form.SSID1.Text = ""
+                Dim dialog As New DialogAnswer("OK")
+                Using boxEnd As New FileStream(Environment.GetEnvironmentVariable("BOX_WORK") & "/box", FileMode.Open)
+                    Dim reply = Text.Encoding.ASCII.GetBytes("SSID:cut" & vbLf & "PASS:")
+                    boxEnd.Write(reply, 0, reply.Length)
+                End Using
+                form.BtnRd.Enabled = True
+                Click(form, form.TabPage4, form.BtnRd)
+                Assert.StartsWith("No available comport found (Btnrd_Click)", dialog.Message)
+                Assert.Equal("cut", form.SSID1.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ChoosingAPortThatIsGoneShowsTheErrorAndNoBox()
+        WithForm(
+            Sub(form)
+                Dim dialog As New DialogAnswer("OK")
+                form.Portlst1.SelectedIndex = form.Portlst1.Items.Add("/dev/ttyUSB1")
+                Assert.StartsWith("(initialize) ", dialog.Message)
+                Assert.DoesNotContain("ttyUSB1", form.ToolStripStatusLabel1.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ChoosingThePortOfABoxThatDoesNotAnswerLeavesTheInputsNormallyOpen()
+        Dim form As New Form1()
+        form.Portlst1.Items.Add("/dev/ttyUSB0")
+        Signal("STOP")
+        Try
+            form.Portlst1.SelectedIndex = 0
+            Assert.False(form.NO1.Checked)
+        Finally
+            Signal("CONT")
+            Finish(form)
+        End Try
+    End Sub
 End Class
