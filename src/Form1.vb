@@ -623,7 +623,7 @@ Public Class Form1
     ' Parse the serial data and assign values to variables
     Private Sub ParseSerialData(lines As List(Of String))
         For Each line As String In lines
-            ' Splitting at the first colon only keeps the rest of the line as the value, so
+            ' The line is split at its first colon only, so the value is the rest of the line:
             ' "PASS:ab:cd" yields "ab:cd". Lines without a colon are skipped. If the box ends lines
             ' with CR LF, the CR stays on the value because ReadLine stops only at the newline.
             Dim parts As String() = line.Split({":"c}, 2)
