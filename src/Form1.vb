@@ -369,18 +369,18 @@ Public Class Form1
     Private Sub Portlst1_Selected(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Portlst1.SelectedIndexChanged
         ' Selecting a port connects right away; Initialize sends init:1 and then reads the
         ' settings back.
-        Cport = CStr(Portlst1.Text)
+        Cport = Portlst1.Text
         Initialize()
         BtnRd.Enabled = False
     End Sub
 
     Private Sub NO2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NO2.CheckedChanged
-        If NO2.Checked = False Then Pol2 = CStr(0) Else Pol2 = CStr(1)
+        If NO2.Checked = False Then Pol2 = "0" Else Pol2 = "1"
         Button2.Enabled = True
     End Sub
 
     Private Sub NO3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NO3.CheckedChanged
-        If NO3.Checked = False Then Pol3 = CStr(0) Else Pol3 = CStr(1)
+        If NO3.Checked = False Then Pol3 = "0" Else Pol3 = "1"
         Button2.Enabled = True
     End Sub
 
@@ -486,7 +486,7 @@ Public Class Form1
 
     Private Sub NO4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NO4.CheckedChanged
 
-        If NO4.Checked = False Then Pol4 = CStr(0) Else Pol4 = CStr(1)
+        If NO4.Checked = False Then Pol4 = "0" Else Pol4 = "1"
         Button2.Enabled = True
 
     End Sub
@@ -504,7 +504,7 @@ Public Class Form1
     End Sub
 
     Private Sub NO1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NO1.CheckedChanged
-        If NO1.Checked = False Then Pol1 = CStr(0) Else Pol1 = CStr(1)
+        If NO1.Checked = False Then Pol1 = "0" Else Pol1 = "1"
         Button2.Enabled = True
     End Sub
 
