@@ -53,7 +53,7 @@ Public Class Form1
             ' A write blocked longer than 5000 ms throws, which the Catch below reports.
             SerialPort1.WriteTimeout = 5000
 
-            ToolStripStatusLabel1.Text = ("Writing setup to box!")
+            ToolStripStatusLabel1.Text = "Writing setup to box!"
             SerialPort1.WriteLine("MM:" & Mode1)
             SerialPort1.WriteLine("IM:" & Multi1)
             SerialPort1.WriteLine("BR:" & Bright1)
@@ -77,7 +77,7 @@ Public Class Form1
             ' same pair.
             SerialPort1.WriteLine("")
         Catch ex As Exception
-            Sermess = ("Error: Serial Port read timed out.")
+            Sermess = "Error: Serial Port read timed out."
             Result = MsgBox("No available comport found Button2_Click" & ex.Message, MsgBoxStyle.Critical, "ERROR")
             SerialPort1.Close()
             ' The settings were not written: they stay unsaved and the form stays open.
@@ -91,7 +91,7 @@ Public Class Form1
         ' still pending.
         Thread.Sleep(Writesleep)
         SerialPort1.DiscardOutBuffer()
-        ToolStripStatusLabel1.Text = ("Writing finished!")
+        ToolStripStatusLabel1.Text = "Writing finished!"
         SerialPort1.Close()
         ActiveForm.Close()
 
@@ -212,7 +212,7 @@ Public Class Form1
             Dim lines As New List(Of String)
             Try
                 SerialPort1.ReadTimeout = 5000
-                ToolStripStatusLabel1.Text = ("Reading from box!")
+                ToolStripStatusLabel1.Text = "Reading from box!"
                 ' This drains only what has already arrived. A trailing partial line with no
                 ' newline blocks ReadLine for up to ReadTimeout, and the timeout is caught below.
                 While SerialPort1.BytesToRead > 0
@@ -260,19 +260,19 @@ Public Class Form1
         End If
 
         ' BR is a list index from 0 to 9, not a percentage. "BR:4" selects the fifth entry, "50".
-        Brt1.SelectedIndex = (Bright1)
+        Brt1.SelectedIndex = Bright1
         ' SelectedItem matches list entries, so MC and OC must arrive as item text such as
         ' "Green". The save path sends Mcol1.Text and MicOpenClr.Text in that same form.
-        Mcol1.SelectedItem = (Col1)
-        MicOpenClr.SelectedItem = (Col2)
+        Mcol1.SelectedItem = Col1
+        MicOpenClr.SelectedItem = Col2
 
 
         ' PL values are "0" or "1", converted to Boolean; "1" ticks the N/C box.
-        NO1.Checked = (Pol1)
-        NO2.Checked = (Pol2)
-        NO3.Checked = (Pol3)
-        NO4.Checked = (Pol4)
-        BoxNR.SelectedItem = (BoxIP)
+        NO1.Checked = Pol1
+        NO2.Checked = Pol2
+        NO3.Checked = Pol3
+        NO4.Checked = Pol4
+        BoxNR.SelectedItem = BoxIP
 
         If Telc1 = "0" Then
             Telco1.Checked = False
@@ -300,7 +300,7 @@ Public Class Form1
             Dim lines As New List(Of String)
             Try
                 SerialPort1.ReadTimeout = 5000
-                ToolStripStatusLabel1.Text = ("Reading from box!")
+                ToolStripStatusLabel1.Text = "Reading from box!"
                 While SerialPort1.BytesToRead > 0
                     lines.Add(SerialPort1.ReadLine())
                 End While
@@ -343,16 +343,16 @@ Public Class Form1
             Sm1.Checked = False : Mm1.Checked = True
         End If
 
-        Brt1.SelectedIndex = (Bright1)
-        Mcol1.SelectedItem = (Col1)
-        MicOpenClr.SelectedItem = (Col2)
+        Brt1.SelectedIndex = Bright1
+        Mcol1.SelectedItem = Col1
+        MicOpenClr.SelectedItem = Col2
 
 
-        NO1.Checked = (Pol1)
-        NO2.Checked = (Pol2)
-        NO3.Checked = (Pol3)
-        NO4.Checked = (Pol4)
-        BoxNR.SelectedItem = (BoxIP)
+        NO1.Checked = Pol1
+        NO2.Checked = Pol2
+        NO3.Checked = Pol3
+        NO4.Checked = Pol4
+        BoxNR.SelectedItem = BoxIP
 
         If Telc1 = "0" Then Telco1.Checked = False : Exit Sub
         If Telc1 = "1" Then Telco1.Checked = True
@@ -450,14 +450,14 @@ Public Class Form1
             Sermess = message
             SerialPort1.WriteTimeout = 5000
 
-            ToolStripStatusLabel1.Text = ("Setting Update mode!")
+            ToolStripStatusLabel1.Text = "Setting Update mode!"
             ' Only FWUPD:1 and a newline go to the box here; the settings string above is kept in
             ' Sermess only.
             SerialPort1.WriteLine("FWUPD:1")
 
             SerialPort1.WriteLine("")
         Catch ex As Exception
-            Sermess = ("Error: Serial Port read timed out.")
+            Sermess = "Error: Serial Port read timed out."
             Result = MsgBox("No available comport found Button2_Click" & ex.Message, MsgBoxStyle.Critical, "ERROR")
             SerialPort1.Close()
             ' The box is not in update mode, so the form stays open.
@@ -467,7 +467,7 @@ Public Class Form1
 
         Thread.Sleep(updateSleep)
         SerialPort1.DiscardOutBuffer()
-        ToolStripStatusLabel1.Text = ("Writing finished!")
+        ToolStripStatusLabel1.Text = "Writing finished!"
         SerialPort1.Close()
         ActiveForm.Close()
     End Sub
@@ -672,8 +672,8 @@ Public Class Form1
             End If
             ' The colour lists are re-applied after each line, so they follow the most recent MC
             ' and OC values seen.
-            Mcol1.SelectedItem = (Col1)
-            MicOpenClr.SelectedItem = (Col2)
+            Mcol1.SelectedItem = Col1
+            MicOpenClr.SelectedItem = Col2
             ' After the loop the status bar shows the last line received.
             ToolStripStatusLabel1.Text = line ' Display the serial data in the status bar
         Next
