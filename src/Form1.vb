@@ -589,12 +589,11 @@ Public Class Form1
         Inp1.Checked = True
         Sm1.Checked = True
         Portlst1.Items.AddRange(System.IO.Ports.SerialPort.GetPortNames())
-        Dim Number As Object = Portlst1.Items.Count
         Try
             ' This selects the last listed port, and the selection change connects through
             ' Portlst1_Selected. With no ports the index becomes -1, which leaves nothing
             ' selected.
-            Portlst1.SelectedIndex = Number - 1
+            Portlst1.SelectedIndex = Portlst1.Items.Count - 1
         Catch ex As Exception
             Result = MsgBox("(formload) " & ex.Message, MsgBoxStyle.Critical, "ERROR")
             SerialPort1.Close()
